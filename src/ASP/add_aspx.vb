@@ -23,6 +23,195 @@ Namespace ASP
         Private Shared __fileDependencies As Object
 
         <DebuggerNonUserCode>
+        Private Function __BuildControl__control2() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf)
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 218, 68, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlHead1() As HtmlHead
+            Dim head As New HtmlHead("head")
+            head.ID = "Head1"
+            head.Title = "Add report"
+            Me.__PageInspector_SetTraceData(New Object() {head, Nothing, 286, 5094, False})
+            Return head
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control7() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 5380, 14, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control8() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 5426, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRadScriptManager1() As RadScriptManager
+            Dim scriptManager As New RadScriptManager()
+            scriptManager.ID = "RadScriptManager1"
+            Me.__PageInspector_SetTraceData(New Object() {scriptManager, Nothing, 5436, 66, False})
+            Return scriptManager
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control9() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 5502, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRadAjaxManager1() As RadAjaxManager
+            Dim ajaxManager As New RadAjaxManager()
+            ajaxManager.ID = "RadAjaxManager1"
+            Me.__PageInspector_SetTraceData(New Object() {ajaxManager, Nothing, 5512, 62, False})
+            Return ajaxManager
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control10() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 5574, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlMainPanel() As RadAjaxPanel
+            ' Each field follows the text that labels it; the Add button comes last.
+            Dim panel As New RadAjaxPanel()
+            panel.ID = "MainPanel"
+            Dim parser As IParserAccessor = panel
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            Title "))
+            parser.AddParsedSubObject(New TextBox() With {.ID = "TitleTextBox"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            Date (dd/mm/yyyy) "))
+            parser.AddParsedSubObject(New TextBox() With {.ID = "DateTextBox"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            E-mail "))
+            parser.AddParsedSubObject(New TextBox() With {.ID = "EmailTextBox"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            Phone "))
+            parser.AddParsedSubObject(New TextBox() With {.ID = "PhoneTextBox"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            Pages "))
+            parser.AddParsedSubObject(New TextBox() With {.ID = "PagesTextBox"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
+            parser.AddParsedSubObject(New Button() With {.ID = "AddButton", .Text = "Add"})
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
+            Me.__PageInspector_SetTraceData(New Object() {panel, Nothing, 5584, 73889, False})
+            Return panel
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control398() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 79473, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRequiredFieldValidator1() As RequiredFieldValidator
+            Dim validator As New RequiredFieldValidator()
+            validator.ApplyStyleSheetSkin(Me)
+            validator.ID = "RequiredFieldValidator1"
+            validator.ControlToValidate = "TitleTextBox"
+            validator.ErrorMessage = "A title is required."
+            validator.Text = "*"
+            Me.__PageInspector_SetTraceData(New Object() {validator, Nothing, 79483, 171, False})
+            Return validator
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control399() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 79654, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRegularExpressionValidator1() As RegularExpressionValidator
+            Dim validator As New RegularExpressionValidator()
+            validator.ApplyStyleSheetSkin(Me)
+            validator.ID = "RegularExpressionValidator1"
+            validator.ControlToValidate = "DateTextBox"
+            validator.ErrorMessage = "The date must be dd/mm/yyyy."
+            validator.ValidationExpression = "(0[1-9]|[12]\d|3[01])/(0[1-9]|1[0-2])/\d{4}"
+            validator.Text = "*"
+            Me.__PageInspector_SetTraceData(New Object() {validator, Nothing, 79664, 257, False})
+            Return validator
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control400() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 79921, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRegularExpressionValidator2() As RegularExpressionValidator
+            Dim validator As New RegularExpressionValidator()
+            validator.ApplyStyleSheetSkin(Me)
+            validator.ID = "RegularExpressionValidator2"
+            validator.ControlToValidate = "EmailTextBox"
+            validator.ErrorMessage = "The e-mail address is not valid."
+            validator.ValidationExpression = "[^@\s]+@[^@\s]+\.[^@\s]+"
+            validator.Text = "*"
+            Me.__PageInspector_SetTraceData(New Object() {validator, Nothing, 79931, 243, False})
+            Return validator
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control401() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 80174, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRegularExpressionValidator3() As RegularExpressionValidator
+            Dim validator As New RegularExpressionValidator()
+            validator.ApplyStyleSheetSkin(Me)
+            validator.ID = "RegularExpressionValidator3"
+            validator.ControlToValidate = "PhoneTextBox"
+            validator.ErrorMessage = "The phone number is not valid."
+            validator.ValidationExpression = "\+?[0-9 ]{6,15}"
+            validator.Text = "*"
+            Me.__PageInspector_SetTraceData(New Object() {validator, Nothing, 80184, 232, False})
+            Return validator
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control402() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 80416, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControlRegularExpressionValidator4() As RegularExpressionValidator
+            Dim validator As New RegularExpressionValidator()
+            validator.ApplyStyleSheetSkin(Me)
+            validator.ID = "RegularExpressionValidator4"
+            validator.ControlToValidate = "PagesTextBox"
+            validator.ErrorMessage = "The number of pages must be a whole number."
+            validator.ValidationExpression = "\d{1,4}"
+            validator.Text = "*"
+            Me.__PageInspector_SetTraceData(New Object() {validator, Nothing, 80426, 237, False})
+            Return validator
+        End Function
+
+        <DebuggerNonUserCode>
+        Private Function __BuildControl__control403() As LiteralControl
+            Dim literal As New LiteralControl(vbCrLf & "        ")
+            Me.__PageInspector_SetTraceData(New Object() {literal, Nothing, 80663, 10, True})
+            Return literal
+        End Function
+
+        <DebuggerNonUserCode>
         Private Function __BuildControlValidationSummary1() As ValidationSummary
             ' The skin is applied before any property is set, so the values assigned below take
             ' precedence over the skin.
@@ -149,6 +338,11 @@ Namespace ASP
         <DebuggerNonUserCode>
         Public Overrides Sub ProcessRequest(ByVal context As HttpContext)
             MyBase.ProcessRequest(context)
+        End Sub
+
+        ' Page Inspector, a Visual Studio tool, is not loaded here, so the trace data goes nowhere.
+        <DebuggerNonUserCode>
+        Private Sub __PageInspector_SetTraceData(ByVal traceData As Object())
         End Sub
     End Class
 End Namespace

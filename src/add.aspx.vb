@@ -1,0 +1,3 @@
+Partial Public Class reports_add
+    Inherits System.Web.UI.Page
+End Class
